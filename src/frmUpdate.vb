@@ -5,23 +5,23 @@ Public Class frmUpdate
 
     Private Sub btnUpdateOnline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdateOnline.Click
         Dim fInfo As IO.FileInfo = New IO.FileInfo(Application.StartupPath & "\Upgrade.ini")
-        Dim strSavePath, strPwd, strIp, strName As String
+        Dim strSavePath, strPwd, strServer, strName As String
         If fInfo.Exists Then
             fInfo.Attributes = FileAttributes.Normal
             Dim objReader As New StreamReader(Application.StartupPath & "\Upgrade.ini", System.Text.Encoding.Default)
             Dim str As String
             str = objReader.ReadLine
             Dim intP As Integer
-            Dim strL As String
+            Dim strKey As String
             While Not (str Is Nothing)
                 intP = InStr(str, "=")
                 If intP > 0 Then
                     ' Keys match case-insensitively and the value is everything after the first
                     ' "=". Lines without "=" are skipped, and a repeated key keeps its last value.
-                    strL = LCase(Strings.Left(str, intP - 1))
-                    Select Case strL
+                    strKey = LCase(Strings.Left(str, intP - 1))
+                    Select Case strKey
                         Case "server"
-                            strIp = Mid(str, intP + 1)
+                            strServer = Mid(str, intP + 1)
                         Case "dir"
                             strSavePath = Mid(str, intP + 1)
                         Case "user"
@@ -43,7 +43,7 @@ Public Class frmUpdate
             If File.Exists(Application.StartupPath & "\" & "Start.exe") Then
                 ' Start.exe reads its arguments by position: "Server", then server, user, password
                 ' and directory.
-                Process.Start(Application.StartupPath & "\" & "Start.exe", "Server " & QuoteArgument(strIp) & " " & QuoteArgument(strName) & " " & QuoteArgument(strPwd) & " " & QuoteArgument(strSavePath))
+                Process.Start(Application.StartupPath & "\" & "Start.exe", "Server " & QuoteArgument(strServer) & " " & QuoteArgument(strName) & " " & QuoteArgument(strPwd) & " " & QuoteArgument(strSavePath))
             Else
                 MsgBox("缺少应用程序升级组件！", MsgBoxStyle.Exclamation, "提示")
             End If
