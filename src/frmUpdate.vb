@@ -40,10 +40,10 @@ Public Class frmUpdate
             End While
             objReader.Close()
             objReader = Nothing
-            If File.Exists(Application.StartupPath & "\" & "Start.exe") Then
+            If File.Exists(Application.StartupPath & "\Start.exe") Then
                 ' Start.exe reads its arguments by position: "Server", then server, user, password
                 ' and directory.
-                Process.Start(Application.StartupPath & "\" & "Start.exe", "Server " & QuoteArgument(strServer) & " " & QuoteArgument(strName) & " " & QuoteArgument(strPwd) & " " & QuoteArgument(strSavePath))
+                Process.Start(Application.StartupPath & "\Start.exe", "Server " & QuoteArgument(strServer) & " " & QuoteArgument(strName) & " " & QuoteArgument(strPwd) & " " & QuoteArgument(strSavePath))
             Else
                 MsgBox("缺少应用程序升级组件！", MsgBoxStyle.Exclamation, "提示")
             End If
